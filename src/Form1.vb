@@ -22,6 +22,7 @@ Public Class Form1
 
             ' Brings to defined folders for BFBuilder into the combobox
             For Each i As String In BFBuilderdirectories
+                i = i.Replace(Path.DirectorySeparatorChar, "\"c)
                 If i.Contains("BFBuilder\Data") Then
                     ' These folders are skipped by exact name, and every other "BFBuilder\Data..."
                     ' folder is a mod.
