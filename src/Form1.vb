@@ -104,9 +104,8 @@ Public Class Form1
 
     ' Add the folder path to any call to this function
     Public Sub BFMunge(a)
-        ' For mod "ABC" and "Munge.bat" this gives "BFBuilder\dataABC\Munge.bat". The lower-case
-        ' "data" still finds the folder because Windows paths ignore case.
-        munge(a, "BFBuilder\data" & ModID_CB.Text & "\" & a)
+        ' For mod "ABC" and "Munge.bat" this gives "BFBuilder\DataABC\Munge.bat".
+        munge(a, "BFBuilder\Data" & ModID_CB.Text & "\" & a)
     End Sub
 
     ' --Misc Subs-------------------------------------------------------------------------------------------------
@@ -148,7 +147,7 @@ Public Class Form1
 
                 OutputLog_RTB.AppendText(textline & vbCrLf & "Munging..." & vbCrLf & batchfilePath & vbCrLf & textline & vbCrLf)
 
-                .FileName = batchfilePath
+                .FileName = fi.FullName
                 ' Redirecting output requires UseShellExecute off.
                 .UseShellExecute = False
                 .RedirectStandardOutput = True
@@ -168,8 +167,6 @@ Public Class Form1
                 .EnableRaisingEvents = True
                 .SynchronizingObject = Me
                 .Start()
-                .BeginErrorReadLine()
-                .BeginOutputReadLine()
             End With
 
             ' Establish the Outputwindow var
@@ -212,6 +209,9 @@ Public Class Form1
                                      p.Close()
                                      If (p IsNot Nothing) Then p.Dispose()
                                  End Sub
+
+            p.BeginErrorReadLine()
+            p.BeginOutputReadLine()
 
         Catch ex As Exception
             OutputError(ex.Message)
@@ -399,15 +399,15 @@ Public Class Form1
             Dim CM As Process
             CM = New Process
             ' Checks if bat exists then runs it, or if not creates the bat for you
-            If File.Exists("BFBuilder\data" & ModID_CB.Text & "\loc.bat") Then
-                CM.StartInfo.FileName = "BFBuilder\data" & ModID_CB.Text & "\loc.bat"
+            If File.Exists("BFBuilder\Data" & ModID_CB.Text & "\loc.bat") Then
+                CM.StartInfo.FileName = "BFBuilder\Data" & ModID_CB.Text & "\loc.bat"
                 CM.Start()
             Else
                 ' The cd path is relative, so it resolves only from this program's working
                 ' directory, which the new process inherits. "start" opens the edit script in its
                 ' own window.
-                IO.File.WriteAllText("BFBuilder\data" & ModID_CB.Text & "\loc.bat", "cd BFBuilder\data" & ModID_CB.Text & vbCrLf & "start edit_pc_addon_localize.bat")
-                CM.StartInfo.FileName = "BFBuilder\data" & ModID_CB.Text & "\loc.bat"
+                IO.File.WriteAllText("BFBuilder\Data" & ModID_CB.Text & "\loc.bat", "cd BFBuilder\Data" & ModID_CB.Text & vbCrLf & "start edit_pc_addon_localize.bat")
+                CM.StartInfo.FileName = "BFBuilder\Data" & ModID_CB.Text & "\loc.bat"
                 CM.Start()
             End If
 
@@ -433,7 +433,7 @@ Public Class Form1
                     Case "BF Builder"
                         ' CopyDirectory does not overwrite, so a file name already copied into
                         ' _LVL_PC from an earlier item throws and ends the loop.
-                        My.Computer.FileSystem.CopyDirectory("BFBuilder\data" & ModID_CB.Text & "\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC")
+                        My.Computer.FileSystem.CopyDirectory("BFBuilder\Data" & ModID_CB.Text & "\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC")
                     Case "Interface"
                         My.Computer.FileSystem.CopyDirectory("InterfaceBuilder\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC")
                     Case "Addme"

@@ -28,4 +28,17 @@ Module Folders
         Return condition()
     End Function
 
+    ' The Output windows that are open, oldest first.
+    Function OutputWindows() As List(Of OutputWindow)
+        Return Application.OpenForms.OfType(Of OutputWindow).ToList()
+    End Function
+
+    ' Lets a script's process end and its Exited event be handled, then closes every window.
+    Sub CloseForms()
+        WaitFor(Function() False, 2)
+        For Each form In Application.OpenForms.Cast(Of Form).ToList()
+            form.Close()
+        Next
+    End Sub
+
 End Module

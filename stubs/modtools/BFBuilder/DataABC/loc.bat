@@ -1,0 +1,2 @@
+cd BFBuilder\DataABC
+start edit_pc_addon_localize.bat
