@@ -422,7 +422,7 @@ Public Class Form1
         Try
 
             ' Delete the Addon Folder
-            If My.Computer.FileSystem.DirectoryExists("Addon\" & ModID_CB.Text) Then
+            If My.Computer.FileSystem.DirectoryExists(Path.GetFullPath("Addon\" & ModID_CB.Text)) Then
                 ' The old add-on folder is removed first so each compile starts empty.
                 My.Computer.FileSystem.DeleteDirectory("Addon\" & ModID_CB.Text, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
             End If
