@@ -39,7 +39,7 @@ Public Class Form1
             Next
 
             ' Default ModID text
-            ModID_CB.Text = ModID_CB.Items.Item(0)
+            If ModID_CB.Items.Count > 0 Then ModID_CB.Text = ModID_CB.Items.Item(0)
 
             ' Brings in the folders within SideBuilder
             Dim SBdirectories As String() = Directory.GetDirectories("SideBuilder")
@@ -62,8 +62,6 @@ Public Class Form1
             Next
 
         Catch ex As Exception
-            ' With no mod folders the default selection throws, so sides and tools are not loaded
-            ' either.
             OutputError(ex.Message)
         End Try
     End Sub
@@ -251,6 +249,7 @@ Public Class Form1
                 .StartInfo.FileName = "BFBuilder\BFBuilderPro.bat"
                 ' This runs in its own console, and its output is not captured.
                 .Start()
+                .Dispose()
             End With
 
         Catch ex As Exception
@@ -349,6 +348,7 @@ Public Class Form1
                 ' only executables.
                 .StartInfo.FileName = nextlist
                 .Start()
+                .Dispose()
             End With
 
         Catch ex As Exception
@@ -410,6 +410,7 @@ Public Class Form1
                 CM.StartInfo.FileName = "BFBuilder\Data" & ModID_CB.Text & "\loc.bat"
                 CM.Start()
             End If
+            CM.Dispose()
 
         Catch ex As Exception
             OutputError("Make sure you define which mod you are editing in the combo box!" & vbCrLf & ex.Message)
@@ -431,11 +432,11 @@ Public Class Form1
             For Each i In Compile_CBL.CheckedItems
                 Select Case i
                     Case "BF Builder"
-                        ' CopyDirectory does not overwrite, so a file name already copied into
-                        ' _LVL_PC from an earlier item throws and ends the loop.
-                        My.Computer.FileSystem.CopyDirectory("BFBuilder\Data" & ModID_CB.Text & "\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC")
+                        ' Items share _LVL_PC, so a file name already copied there from an earlier
+                        ' item is overwritten by a later one.
+                        My.Computer.FileSystem.CopyDirectory("BFBuilder\Data" & ModID_CB.Text & "\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC", True)
                     Case "Interface"
-                        My.Computer.FileSystem.CopyDirectory("InterfaceBuilder\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC")
+                        My.Computer.FileSystem.CopyDirectory("InterfaceBuilder\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC", True)
                     Case "Addme"
                         My.Computer.FileSystem.CopyFile("BFBuilder\Addon\" & ModID_CB.Text & "\addme.script", "Addon\" & ModID_CB.Text & "\addme.script")
                 End Select
@@ -449,7 +450,7 @@ Public Class Form1
                     ' A checked item is copied as a side only when it equals a side name. The
                     ' three fixed items match none unless a side shares their name.
                     If i = j Then
-                        My.Computer.FileSystem.CopyDirectory("SideBuilder\" & j & "\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC")
+                        My.Computer.FileSystem.CopyDirectory("SideBuilder\" & j & "\_LVL_PC", "Addon\" & ModID_CB.Text & "\data\_LVL_PC", True)
                     End If
                 Next
 

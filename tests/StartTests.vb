@@ -24,12 +24,18 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub NoModFolderLogsError()
+    Public Sub NoModFolderStillListsSidesAndTools()
         NewFolder()
         Directory.CreateDirectory(Path.Combine("BFBuilder", "Data"))
+        Directory.CreateDirectory(Path.Combine("SideBuilder", "rep"))
+        File.WriteAllText("tools.ini", "One#one.bat;" & vbCrLf)
         Using main As New Form1
             main.Show()
-            Assert.Contains("ERROR", main.OutputLog_RTB.Text)
+            Assert.Empty(main.ModID_CB.Items)
+            Assert.Equal({"rep"}, main.SideBuilder_CLB.Items.Cast(Of String))
+            Assert.Equal(4, main.Compile_CBL.CheckedItems.Count)
+            Assert.Equal({"One"}, main.Tools_CB.Items.Cast(Of String))
+            Assert.DoesNotContain("ERROR", main.OutputLog_RTB.Text)
         End Using
     End Sub
 

@@ -78,7 +78,7 @@ Public Class ToolTests
 
     <Fact>
     Public Sub CompilingTwiceCopiesWhatIsCheckedEachTime()
-        For Each lvl In {"BFBuilder/DataABC/_LVL_PC/ABC.lvl", "InterfaceBuilder/_LVL_PC/common.lvl", "SideBuilder/rep/_LVL_PC/rep.lvl", "SideBuilder/imp/_LVL_PC/imp.lvl"}
+        For Each lvl In {"BFBuilder/DataABC/_LVL_PC/ABC.lvl", "InterfaceBuilder/_LVL_PC/common.lvl", "SideBuilder/rep/_LVL_PC/rep.lvl", "SideBuilder/imp/_LVL_PC/imp.lvl", "SideBuilder/rep/_LVL_PC/common.lvl"}
             Directory.CreateDirectory(Path.GetDirectoryName(lvl))
             File.WriteAllText(lvl, lvl)
         Next
@@ -86,12 +86,13 @@ Public Class ToolTests
         Dim addon = Path.Combine(dir, "Addon/ABC")
         main.Button10.PerformClick()
         Assert.True(File.Exists(Path.Combine(addon, "data/_LVL_PC/imp.lvl")))
+        Assert.Equal("SideBuilder/rep/_LVL_PC/common.lvl", File.ReadAllText(Path.Combine(addon, "data/_LVL_PC/common.lvl")))
 
         main.Compile_CBL.SetItemChecked(main.Compile_CBL.Items.IndexOf("Interface"), False)
         main.Compile_CBL.SetItemChecked(main.Compile_CBL.Items.IndexOf("imp"), False)
         main.Button10.PerformClick()
         Assert.DoesNotContain("ERROR", main.OutputLog_RTB.Text)
-        Assert.Equal({"ABC.lvl", "rep.lvl"}, Directory.GetFiles(Path.Combine(addon, "data/_LVL_PC")).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+        Assert.Equal({"ABC.lvl", "common.lvl", "rep.lvl"}, Directory.GetFiles(Path.Combine(addon, "data/_LVL_PC")).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
         Assert.Equal(File.ReadAllText("BFBuilder/Addon/ABC/addme.script"), File.ReadAllText(Path.Combine(addon, "addme.script")))
     End Sub
 
