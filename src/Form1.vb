@@ -220,7 +220,7 @@ Public Class Form1
     ' --Interface Builder-------------------------------------------------------------------------------------------------
 
     ' Munge interface folder
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles InterfaceMunge_BT.Click
+    Private Sub InterfaceMunge_BT_Click(sender As Object, e As EventArgs) Handles InterfaceMunge_BT.Click
         munge("Common.bat", "InterfaceBuilder\common.bat")
     End Sub
 
