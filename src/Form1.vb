@@ -101,21 +101,21 @@ Public Class Form1
     End Sub
 
     ' Add the folder path to any call to this function
-    Public Sub BFMunge(a)
+    Public Sub BFMunge(batchfileName)
         ' For mod "ABC" and "Munge.bat" this gives "BFBuilder\DataABC\Munge.bat".
-        munge(a, "BFBuilder\Data" & ModID_CB.Text & "\" & a)
+        munge(batchfileName, "BFBuilder\Data" & ModID_CB.Text & "\" & batchfileName)
     End Sub
 
     ' --Misc Subs-------------------------------------------------------------------------------------------------
 
     ' Run this to produce error messages rather than just ignoring errors.
-    Public Sub OutputError(a)
-        OutputLog_RTB.AppendText(textline & vbCrLf & "ERROR:" & vbCrLf & a & vbCrLf & textline & vbCrLf)
+    Public Sub OutputError(message)
+        OutputLog_RTB.AppendText(textline & vbCrLf & "ERROR:" & vbCrLf & message & vbCrLf & textline & vbCrLf)
     End Sub
 
     ' -- Munge Sub
     Private CurrentProcessID As Integer = -1
-    Sub munge(a, c)
+    Sub munge(batchfileName, batchfilePath)
         Try
             ' Establish the OutputWindow as a var
             Dim OP As OutputWindow
@@ -124,8 +124,6 @@ Public Class Form1
             Dim p As Process
             Dim pi As ProcessStartInfo
 
-            ' Path attribute
-            Dim batchfilePath As String = c
             ' A missing script throws here, and the error goes to the log with no output window
             ' opened.
             Dim str As String = File.ReadAllText(batchfilePath)
@@ -267,11 +265,9 @@ Public Class Form1
     ' Munges sides
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Try
-            ' Define check box items
-            Dim a = SideBuilder_CLB.CheckedItems
             ' Each checked side starts its own process and window without waiting. Side "rep" runs
             ' "SideBuilder\rep\munge rep.bat".
-            For Each i In a
+            For Each i In SideBuilder_CLB.CheckedItems
                 ' Pass the side information to the munge sub
                 munge("munge " & i & ".bat", "SideBuilder\" & i & "\" & "munge " & i & ".bat")
 
