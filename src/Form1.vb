@@ -328,21 +328,21 @@ Public Class Form1
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         Try
             Dim CM As Process
-            Dim currentlist As Integer
+            Dim toolIndex As Integer
             ' Creates a new process for every run
             CM = New Process
 
             ' Grabs the saved path in tools.ini to open the exe file from
-            Dim nextlist As String
+            Dim toolPath As String
             ' IndexOf needs an exact match. With duplicate names the first one wins, and a typed
             ' name not in the list gives -1, which throws on the next line.
-            currentlist = ToolListNAME.IndexOf(Tools_CB.Text)
-            nextlist = ToolListPATH.Item(currentlist)
+            toolIndex = ToolListNAME.IndexOf(Tools_CB.Text)
+            toolPath = ToolListPATH.Item(toolIndex)
 
             With CM
                 ' This starts through the shell, so any file with an associated program opens, not
                 ' only executables.
-                .StartInfo.FileName = nextlist
+                .StartInfo.FileName = toolPath
                 .Start()
                 .Dispose()
             End With
@@ -356,13 +356,13 @@ Public Class Form1
     ' Finds and deletes the index path in the tool ini
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Try
-            Dim currentlist As Integer
-            currentlist = ToolListNAME.IndexOf(Tools_CB.Text)
+            Dim toolIndex As Integer
+            toolIndex = ToolListNAME.IndexOf(Tools_CB.Text)
             Dim listFromFile As List(Of String) = File.ReadAllLines("tools.ini").ToList()
             ' The list index is used as the file line index, and the two agree only while every
             ' earlier line was parsed. A name not in the list gives -1 and throws here, leaving
             ' the file unchanged.
-            listFromFile.RemoveAt(currentlist)
+            listFromFile.RemoveAt(toolIndex)
             File.WriteAllLines("tools.ini", listFromFile)
             PopulateTools()
 

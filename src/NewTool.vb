@@ -12,13 +12,13 @@ Public Class NewTool
             Try
                 ' tools.ini is read from the current directory; if it is missing, ReadAllText
                 ' throws, the message is shown and nothing is written.
-                Dim FileLocation As String = IO.File.ReadAllText("tools.ini")
+                Dim ToolsIniText As String = IO.File.ReadAllText("tools.ini")
                 ' Each entry is one line, name#path; then CRLF, e.g. Munge#C:\tools\munge.exe;
-                Dim MyString As String = Name_TB.Text
-                MyString += "#"
-                MyString += Path_TB.Text
-                MyString += ";" & vbCrLf
-                IO.File.WriteAllText("tools.ini", FileLocation + MyString)
+                Dim ToolEntry As String = Name_TB.Text
+                ToolEntry += "#"
+                ToolEntry += Path_TB.Text
+                ToolEntry += ";" & vbCrLf
+                IO.File.WriteAllText("tools.ini", ToolsIniText + ToolEntry)
                 MsgBox("Tool added!")
                 Me.Close()
             Catch ex As Exception
