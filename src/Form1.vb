@@ -300,13 +300,13 @@ Public Class Form1
             For Each line In File.ReadLines("tools.ini")
                 ' A line lacking "#" or ";", blank lines included, throws below, and the loop
                 ' stops, so that line and every later one are left out of the list.
-                Incbit = line.ToString.IndexOf(";") + 1
-                endbit = line.ToString.IndexOf("#")
+                Incbit = line.IndexOf(";") + 1
+                endbit = line.IndexOf("#")
                 ' Each tools.ini line is read as name, "#", path, ";". For "Editor#tools\ed.exe;"
                 ' endbit is 6 and Incbit is 20, so the path becomes "tools\ed.exe" with the ";"
                 ' dropped. The name keeps what is before "#" plus anything after ";".
-                SavedPath = line.ToString.Remove(0, endbit + 1).Remove(Incbit - (endbit + 2), 1)
-                SavedName = line.ToString.Remove(endbit, Incbit - endbit)
+                SavedPath = line.Remove(0, endbit + 1).Remove(Incbit - (endbit + 2), 1)
+                SavedName = line.Remove(endbit, Incbit - endbit)
 
                 Tools_CB.Items.Add(SavedName)
                 ' Names and paths stay at the same index in file order, and opening and deleting a
@@ -438,11 +438,7 @@ Public Class Form1
                 End Select
 
                 ' Do the sides
-                Dim Templist As New ArrayList
-                For Each k In SideBuilder_CLB.Items
-                    Templist.Add(k)
-                Next
-                For Each j In Templist
+                For Each j In SideBuilder_CLB.Items
                     ' A checked item is copied as a side only when it equals a side name. The
                     ' three fixed items match none unless a side shares their name.
                     If i = j Then
